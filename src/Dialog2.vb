@@ -7,21 +7,21 @@ Public Class Dialog2
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
         ' Chosen.txt shares the quote folder, so it is removed before files are counted as quotes.
-        IO.File.Delete("c:\FenvaRex\QuoteCoach\Chosen.txt")
+        IO.File.Delete("c:/FenvaRex/QuoteCoach/Chosen.txt")
 
         Dim x As Integer
-        Dim di As New IO.DirectoryInfo("c:\FenvaRex\QuoteCoach")
+        Dim di As New IO.DirectoryInfo("c:/FenvaRex/QuoteCoach")
         x = di.GetFiles().Length
         For i = 0 To x - 1
             ' List position 0 maps to Quotes1.txt.
-            IO.File.Delete("c:\FenvaRex\QuoteCoach\Quotes" & ListBox1.SelectedIndex + 1 & ".txt")
+            IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & ListBox1.SelectedIndex + 1 & ".txt")
         Next
 
         Dim irep As Integer
         Dim filename As String
         Dim sr As IO.StreamReader
         Dim sw As IO.StreamWriter
-        Dim arrays As String() = IO.Directory.GetFiles("c:\FenvaRex\QuoteCoach\")
+        Dim arrays As String() = IO.Directory.GetFiles("c:/FenvaRex/QuoteCoach/")
         Dim prevnum As Integer
         If arrays.Length > 0 Then
             ' Drops the first 39 and the last 4 characters, then parses the rest; Convert.ToInt32
@@ -32,11 +32,11 @@ Public Class Dialog2
             ' After one of N quotes is deleted, N-1 files remain and the highest is QuotesN; with
             ' 5 quotes and Quotes1 deleted, Quotes5 becomes Quotes1.
             If irep = 2 Then
-                sr = New IO.StreamReader("c:\FenvaRex\QuoteCoach\Quotes" & arrays.Length + 1 & ".txt")
+                sr = New IO.StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
                 Dim L As String = sr.ReadToEnd
                 sr.Close()
-                IO.File.Delete("c:\FenvaRex\QuoteCoach\Quotes" & arrays.Length + 1 & ".txt")
-                sw = New IO.StreamWriter("c:\FenvaRex\QuoteCoach\Quotes1.txt")
+                IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
+                sw = New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes1.txt")
                 sw.Write(L)
                 sw.Close()
 
@@ -49,11 +49,11 @@ Public Class Dialog2
                     ' A step other than 1 marks the gap, and its midpoint names the missing file,
                     ' e.g. 3 and 5 give Quotes4.
                     If irep - prevnum <> 1 Then
-                        sr = New IO.StreamReader("c:\FenvaRex\QuoteCoach\Quotes" & arrays.Length + 1 & ".txt")
+                        sr = New IO.StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
                         Dim L As String = sr.ReadToEnd
                         sr.Close()
-                        IO.File.Delete("c:\FenvaRex\QuoteCoach\Quotes" & arrays.Length + 1 & ".txt")
-                        sw = New IO.StreamWriter("c:\FenvaRex\QuoteCoach\Quotes" & (irep + prevnum) / 2 & ".txt")
+                        IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
+                        sw = New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes" & (irep + prevnum) / 2 & ".txt")
                         sw.Write(L)
                         sw.Close()
                     End If
@@ -72,7 +72,7 @@ Public Class Dialog2
         OK_Button.Show()
         ListBox1.Items.Clear()
         Dim i As Integer
-        Dim di As New IO.DirectoryInfo("c:\FenvaRex\QuoteCoach")
+        Dim di As New IO.DirectoryInfo("c:/FenvaRex/QuoteCoach")
         i = di.GetFiles().Length
         ' With no files OK is hidden, so nothing can be deleted.
         If i = 0 Then
@@ -81,7 +81,7 @@ Public Class Dialog2
         End If
         ' Expects Quotes1 to QuotesN with no gaps; a missing number throws when opened.
         For j = 0 To i - 1
-            Dim R As New IO.StreamReader("c:\FenvaRex\QuoteCoach\Quotes" & (j + 1) & ".txt")
+            Dim R As New IO.StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & (j + 1) & ".txt")
             ListBox1.Items.Add(R.ReadLine)
             R.Close()
         Next

@@ -23,10 +23,10 @@ Public Class Game
 
         'Diemnsions the array as the number of Quotes lists selected.
         'Reads the quotes list randomizer.
-        Dim noOfLines As Integer = File.ReadAllLines("c:\FenvaRex\QuoteCoach\Chosen.txt").Length
+        Dim noOfLines As Integer = File.ReadAllLines("c:/FenvaRex/QuoteCoach/Chosen.txt").Length
         Dim chosenListArray(noOfLines - 1) As Integer
         'Reads the quotes list randomizer.
-        Dim chosenList As New StreamReader("c:\FenvaRex\QuoteCoach\Chosen.txt")
+        Dim chosenList As New StreamReader("c:/FenvaRex/QuoteCoach/Chosen.txt")
         For i = 0 To noOfLines - 1
             ' Each line is converted to Integer, so a non-numeric line in Chosen.txt throws here.
             chosenListArray(i) = chosenList.ReadLine
@@ -37,7 +37,7 @@ Public Class Game
         Dim noOfQuotesInChoosenList As Integer
         For i = 0 To chosenListArray.Length - 1           'Reads how many quotes there are to be read. (each quotesList)
             'Finds out how many location are going to be input and redimenstions the array to hold them.
-            noOfQuotesInChoosenList = File.ReadAllLines("c:\FenvaRex\QuoteCoach\Quotes" & chosenListArray(i) + 1 & ".txt").Length
+            noOfQuotesInChoosenList = File.ReadAllLines("c:/FenvaRex/QuoteCoach/Quotes" & chosenListArray(i) + 1 & ".txt").Length
             ' The first line of each list is a header, skipped below, so it is not counted as a
             ' quote.
             noOfQuotesInChoosenList -= 1
@@ -54,7 +54,7 @@ Public Class Game
                 markEnd += 1                                    'New quotes go after the ones already stored.
             End If
             'Opens the first quote collection
-            Dim quotes As New StreamReader("c:\FenvaRex\QuoteCoach\Quotes" & chosenListArray(i) + 1 & ".txt")
+            Dim quotes As New StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & chosenListArray(i) + 1 & ".txt")
             quotes.ReadLine()                          'Throw away the first line.
             For s = 0 To noOfQuotesInChoosenList - 1        'Reads the QuotesLists, if there is 5 quotes they are is doing this 5 times
                 quotesArray(0, (markEnd + s) - 1) = quotes.ReadLine 'Rewrite 1st Quote to Array for no1, when s=1 rewrite to no2 etc.
@@ -63,7 +63,7 @@ Public Class Game
             quotes.Close()                              'Closes the Current .txt file thats been read.
         Next
         'This code deletes the Chosen.txt list because of saftey and cybercrime reasons don your like that other people can type in words that you are going to eventually read. Could be silly wording or theft.
-        File.Delete("c:\FenvaRex\QuoteCoach\Chosen.txt")
+        File.Delete("c:/FenvaRex/QuoteCoach/Chosen.txt")
 
         'This for next makes the second array a, if forexample array 1 is " " then the array 2 will be a ' n ' .. This is used for the next section so you do get the same quote twice.
         For i = 0 To quotesArray.Length / 2 - 1
