@@ -16,4 +16,21 @@ Public Class Form1
             R.Close()
         Next
     End Sub
+
+    Private Sub StartButton_Click(sender As Object, e As EventArgs) Handles StartButton.Click
+        ' Game would look for ever for a quote when no list is chosen.
+        If CheckedListBox1.CheckedIndices.Count = 0 Then
+            MsgBox("Tick a list of quotes first.")
+            Exit Sub
+        End If
+        ' Game reads the zero-based index of each ticked list, one a line, and deletes the file.
+        Dim sw As New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Chosen.txt", False)
+        For Each i As Integer In CheckedListBox1.CheckedIndices
+            sw.WriteLine(i)
+        Next
+        sw.Close()
+        Using g As New Game
+            g.ShowDialog(Me)
+        End Using
+    End Sub
 End Class

@@ -43,7 +43,7 @@ Public Class Game
             noOfQuotesInChoosenList -= 1
             ' Length counts both rows, so half of it is the number of quote columns.
             Dim markEnd As Integer = quotesArray.Length / 2    'Sets an End Marker for the end of the quotes.
-            If quotesArray.Length = 2 Then                      'The length will be 2 if the user queued nothing.
+            If i = 0 Then                                       'Nothing is queued before the first list.
                 ' ReDim Preserve can only change the last dimension, which is why quotes are
                 ' indexed by the second dimension and the row by the first.
                 ReDim Preserve quotesArray(1, noOfQuotesInChoosenList - 1)
