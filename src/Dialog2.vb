@@ -22,11 +22,13 @@ Public Class Dialog2
         Dim sr As IO.StreamReader
         Dim sw As IO.StreamWriter
         Dim arrays As String() = IO.Directory.GetFiles("c:/FenvaRex/QuoteCoach/")
+        ' The gap search needs the files in number order, Quotes2 before Quotes10; GetFiles gives no set order on Linux.
+        Array.Sort(arrays, Function(a, b) Val(a.Substring(29)).CompareTo(Val(b.Substring(29))))
         Dim prevnum As Integer
         If arrays.Length > 0 Then
-            ' Drops the first 39 and the last 4 characters, then parses the rest; Convert.ToInt32
+            ' Drops the first 29 and the last 4 characters, then parses the rest; Convert.ToInt32
             ' throws on non-digit text.
-            filename = arrays(0).Substring(39, arrays(0).Length - 39)
+            filename = arrays(0).Substring(29, arrays(0).Length - 29)
             filename = filename.Substring(0, filename.Length - 4)
             irep = Convert.ToInt32(filename)
             ' After one of N quotes is deleted, N-1 files remain and the highest is QuotesN; with
@@ -43,7 +45,7 @@ Public Class Dialog2
             Else
                 For j = 1 To di.GetFiles().Length - 1
                     prevnum = irep
-                    filename = arrays(j).Substring(39, arrays(j).Length - 39)
+                    filename = arrays(j).Substring(29, arrays(j).Length - 29)
                     filename = filename.Substring(0, filename.Length - 4)
                     irep = Convert.ToInt32(filename)
                     ' A step other than 1 marks the gap, and its midpoint names the missing file,

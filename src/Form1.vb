@@ -33,4 +33,38 @@ Public Class Form1
             g.ShowDialog(Me)
         End Using
     End Sub
+
+    Private Sub NewButton_Click(sender As Object, e As EventArgs) Handles NewButton.Click
+        Dim num As Integer = CheckedListBox1.Items.Count + 1
+        IO.File.Create("c:/FenvaRex/QuoteCoach/Quotes" & num & ".txt").Close()
+        ' A new list that is not saved would stay empty, so it is deleted again.
+        If EditList(num - 1) <> DialogResult.OK Then IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & num & ".txt")
+        Form1_Load(sender, e)
+    End Sub
+
+    Private Sub EditButton_Click(sender As Object, e As EventArgs) Handles EditButton.Click
+        If CheckedListBox1.SelectedIndex = -1 Then
+            MsgBox("Select a list of quotes first.")
+            Exit Sub
+        End If
+        EditList(CheckedListBox1.SelectedIndex)
+        Form1_Load(sender, e)
+    End Sub
+
+    Private Sub DeleteButton_Click(sender As Object, e As EventArgs) Handles DeleteButton.Click
+        Using d As New Dialog2
+            d.ShowDialog(Me)
+        End Using
+        Form1_Load(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a fresh Edit on the list with the given zero-based index, which it reads from Chosen.txt.
+    ''' </summary>
+    Private Function EditList(index As Integer) As DialogResult
+        IO.File.WriteAllText("c:/FenvaRex/QuoteCoach/Chosen.txt", index & vbCrLf)
+        Using f As New Edit
+            Return f.ShowDialog(Me)
+        End Using
+    End Function
 End Class
