@@ -3,7 +3,7 @@ Imports Xunit
 
 Public Class GameTests
     ''' <summary>Ticks the given lists and plays one game from Start, answering each quote with reply(quote, shown
-    ''' words); returns the windows seen, and for each Check the quote, the score and both answer labels.</summary>
+    ''' words); returns the Game and the windows left open after it, and for each Check the quote, the score and both answer labels.</summary>
     Private Shared Function Play(lists As String(), ticked As Integer(), reply As Func(Of String, String, String),
                                  rounds As List(Of String())) As List(Of Form)
         NewFolder(lists)
@@ -16,11 +16,10 @@ Public Class GameTests
             Next
             Answer(f, AddressOf f.StartButton.PerformClick,
                    Sub(w)
-                       If Not seen.Contains(w) Then seen.Add(w)
                        Dim g = TryCast(w, QuoteCoach.Game)
-                       If g Is Nothing Then
-                           w.Close()
-                       ElseIf g.Check.Visible Then
+                       If g Is Nothing Then Return
+                       If Not seen.Contains(g) Then seen.Add(g)
+                       If g.Check.Visible Then
                            Dim shown = g.Quote.Text.Trim(""""c).Trim()
                            Dim quote = quotes.Single(Function(q) q.StartsWith(shown & " "))
                            g.TextBox1.Text = reply(quote, shown)
