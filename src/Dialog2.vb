@@ -75,7 +75,8 @@ Public Class Dialog2
         ListBox1.Items.Clear()
         Dim i As Integer
         Dim di As New IO.DirectoryInfo("c:/FenvaRex/QuoteCoach")
-        i = di.GetFiles().Length
+        ' Only the quote lists are counted, so a Chosen.txt left behind is not taken for one.
+        i = di.GetFiles("Quotes*.txt").Length
         ' With no files OK is hidden, so nothing can be deleted.
         If i = 0 Then
             ListBox1.Items.Add("There are no quotes!")

@@ -18,7 +18,7 @@ Public Class Form1
     End Sub
 
     Private Sub StartButton_Click(sender As Object, e As EventArgs) Handles StartButton.Click
-        ' Game would look for ever for a quote when no list is chosen.
+        ' With no list chosen, Game would have no quote to ask.
         If CheckedListBox1.CheckedIndices.Count = 0 Then
             MsgBox("Tick a list of quotes first.")
             Exit Sub

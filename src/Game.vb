@@ -67,14 +67,15 @@ Public Class Game
 
         'This for next makes the second array a, if forexample array 1 is " " then the array 2 will be a ' n ' .. This is used for the next section so you do get the same quote twice.
         For i = 0 To quotesArray.Length / 2 - 1
-            ' Empty slots are marked "y" so the random pick in game never lands on them.
-            If quotesArray(0, i) <> "" Then
+            ' Empty slots and one-word quotes, which game cannot split, are marked "y" so the
+            ' random pick in game never lands on them.
+            If Split(quotesArray(0, i), " ").Length >= 2 Then
                 quotesArray(1, i) = "n"
             Else
                 quotesArray(1, i) = "y"
             End If
         Next
-        game()                                              'Activates the Games
+        NextButton_Click(sender, e)                         'Activates the Games, or ends them at once if no quote is left
     End Sub
     Private Sub game()
         'The Game

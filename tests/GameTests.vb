@@ -61,6 +61,17 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub SkipsOneWordQuotesAndEndsAtOnceWhenNoQuoteIsLeft()
+        Dim rounds As New List(Of String())
+        Play({"Mixed" & vbLf & "single" & vbLf & "two words here" & vbLf}, {0}, Function(q, shown) "", rounds)
+        Assert.Equal({"two words here"}, rounds.Select(Function(r) r(0)))
+        rounds.Clear()
+        Dim seen = Play({"Only a title" & vbLf}, {0}, Function(q, shown) "", rounds)
+        Assert.Empty(rounds)
+        Assert.IsType(Of QuoteCoach.End_of_Quotes)(seen.Last())
+    End Sub
+
+    <Fact>
     Public Sub StartWithNothingTickedOpensNoGame()
         NewFolder("Famous" & vbLf & "to be or not to be" & vbLf)
         Dim seen As New List(Of Form)

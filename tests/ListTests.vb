@@ -56,6 +56,9 @@ Public Class ListTests
         NewFolder(lists.ToArray())
         Using f As New QuoteCoach.Form1()
             f.Show()
+            ' Closing Edit with its X leaves Chosen.txt behind.
+            f.CheckedListBox1.SelectedIndex = 0
+            Answer(f, AddressOf f.EditButton.PerformClick, Sub(w) w.Close())
             For Each title In {"L1", "L6", "L10", "L11", Nothing}
                 Answer(f, AddressOf f.DeleteButton.PerformClick,
                        Sub(w)
