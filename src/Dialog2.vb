@@ -70,7 +70,7 @@ Public Class Dialog2
         Me.Close()
     End Sub
 
-    Private Sub Dialog1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Dialog2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         OK_Button.Show()
         ListBox1.Items.Clear()
         Dim i As Integer
