@@ -11,7 +11,7 @@ Public Class Edit
         num = sr.ReadLine + 1
         sr.Close()
         ' False overwrites the file, and WriteLine adds a line break at the end.
-        Dim sw As New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes" & Convert.ToInt32(num) & ".txt", False)
+        Dim sw As New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes" & num & ".txt", False)
         sw.WriteLine(TextBox1.Text)
         sw.Close()
         ' Chosen.txt is removed on both OK and Cancel.

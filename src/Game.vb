@@ -124,7 +124,7 @@ Public Class Game
         'Adds the missing words to the array
         For i = 0 To missingWordArray.Length - 1
             ' The i-th hidden word sits at splitPoint + 1 + i, the word after the last one shown.
-            missingWordArray(i) = splitquote(CInt(splitPoint + 1 + i))          'Adds the missing words to the array.
+            missingWordArray(i) = splitquote(splitPoint + 1 + i)          'Adds the missing words to the array.
         Next
         'Holds whether each word the user typed is correct.
         Dim checkArray(Document.Length - 1) As Boolean
