@@ -17,7 +17,7 @@ Public Class Dialog2
             IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & ListBox1.SelectedIndex + 1 & ".txt")
         Next
 
-        Dim irep As Integer
+        Dim num As Integer
         Dim filename As String
         Dim sr As IO.StreamReader
         Dim sw As IO.StreamWriter
@@ -30,10 +30,10 @@ Public Class Dialog2
             ' throws on non-digit text.
             filename = arrays(0).Substring(29, arrays(0).Length - 29)
             filename = filename.Substring(0, filename.Length - 4)
-            irep = Convert.ToInt32(filename)
+            num = Convert.ToInt32(filename)
             ' After one of N quotes is deleted, N-1 files remain and the highest is QuotesN; with
             ' 5 quotes and Quotes1 deleted, Quotes5 becomes Quotes1.
-            If irep = 2 Then
+            If num = 2 Then
                 sr = New IO.StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
                 Dim L As String = sr.ReadToEnd
                 sr.Close()
@@ -44,18 +44,18 @@ Public Class Dialog2
 
             Else
                 For j = 1 To di.GetFiles().Length - 1
-                    prevnum = irep
+                    prevnum = num
                     filename = arrays(j).Substring(29, arrays(j).Length - 29)
                     filename = filename.Substring(0, filename.Length - 4)
-                    irep = Convert.ToInt32(filename)
+                    num = Convert.ToInt32(filename)
                     ' A step other than 1 marks the gap, and its midpoint names the missing file,
                     ' e.g. 3 and 5 give Quotes4.
-                    If irep - prevnum <> 1 Then
+                    If num - prevnum <> 1 Then
                         sr = New IO.StreamReader("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
                         Dim L As String = sr.ReadToEnd
                         sr.Close()
                         IO.File.Delete("c:/FenvaRex/QuoteCoach/Quotes" & arrays.Length + 1 & ".txt")
-                        sw = New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes" & (irep + prevnum) / 2 & ".txt")
+                        sw = New IO.StreamWriter("c:/FenvaRex/QuoteCoach/Quotes" & (num + prevnum) / 2 & ".txt")
                         sw.Write(L)
                         sw.Close()
                     End If

@@ -117,33 +117,33 @@ Public Class Game
 
         'Change the Index of all the arrays to be coorent so it will always be 0 - ... for each array.
         'Removes spaces, An array Which can have many quotes.
-        Dim Document() As String = Split(TextBox1.Text, " ")
+        Dim answerWords() As String = Split(TextBox1.Text, " ")
         'Holds all the missing words in a 1D Array
         Dim missingWordArray((splitquote.Length - 1) - (splitPoint + 1)) As String
-        Dim continutesPull As Boolean = True
+        Dim allCorrect As Boolean = True
         'Adds the missing words to the array
         For i = 0 To missingWordArray.Length - 1
             ' The i-th hidden word sits at splitPoint + 1 + i, the word after the last one shown.
             missingWordArray(i) = splitquote(splitPoint + 1 + i)          'Adds the missing words to the array.
         Next
         'Holds whether each word the user typed is correct.
-        Dim checkArray(Document.Length - 1) As Boolean
+        Dim checkArray(answerWords.Length - 1) As Boolean
 
         ' When the word counts differ, checkArray stays all False and no point is given. Splitting
         ' on single spaces means a double space adds an empty word and changes the count.
-        If Document.Length = missingWordArray.Length Then           'Checks in the lengonc is the same for both the document and the missing array.
+        If answerWords.Length = missingWordArray.Length Then           'Checks in the lengonc is the same for both the document and the missing array.
 
             'For to check if each word is correct
-            For i = 0 To Document.Length - 1
-                If Document(i) = missingWordArray(i) Then checkArray(i) = True         'Marks the word as correct
+            For i = 0 To answerWords.Length - 1
+                If answerWords(i) = missingWordArray(i) Then checkArray(i) = True         'Marks the word as correct
             Next
         End If
 
         'For Next to check if there are any missing
         For i = 0 To checkArray.Length - 1
-            If checkArray(i) = False Then continutesPull = False
+            If checkArray(i) = False Then allCorrect = False
         Next
-        If continutesPull = True Then
+        If allCorrect = True Then
             'Sets up Score
             Score += 1
             Label3.Text = Score
@@ -152,9 +152,9 @@ Public Class Game
             Label1.Text += missingWordArray(i) & " "
         Next
         ' Label2 is still filled below but stays hidden when every word matched.
-        If continutesPull = True Then Label2.Hide()        'Hides the if the answer is fully correct
-        For i = 0 To Document.Length - 1                'Shows the users answer
-            Label2.Text += Document(i) & " "
+        If allCorrect = True Then Label2.Hide()        'Hides the if the answer is fully correct
+        For i = 0 To answerWords.Length - 1                'Shows the users answer
+            Label2.Text += answerWords(i) & " "
         Next
         Check.Hide()                                    'Sets up Buttons
         NextButton.Show()
